@@ -45,6 +45,13 @@ Public Class Form1
     ''' </summary>
     Dim m As Integer
 
+    ''' <summary>
+    ''' Writes a total as hh:mm:ss without its sign, as the custom format does, but with all its
+    ''' hours. Example: -1.01:00:05 gives 25:00:05.
+    ''' </summary>
+    Private Function FormatTotal(total As TimeSpan) As String
+        Return Math.Abs(total.Days * 24 + total.Hours).ToString("00") & total.ToString("\:mm\:ss")
+    End Function
 
     ''' <summary>
     ''' Ticks every 50 ms on the UI thread. The elapsed time comes from the timestamp, not from
@@ -54,40 +61,40 @@ Public Class Form1
         ' TimeStamp1 - Now is negative, so totals grow toward more negative values. Example:
         ' banked -00:02:00 plus a 90 s run gives -00:03:30.
         TimSpan1b = TimSpan1a.Add(TimeStamp1 - Now)
-        ' The custom format prints no sign, so the negative total shows as 00:03:30. hh is the
-        ' hours part only, so a total of 25 hours shows as 01:00:00.
-        Label1.Text = TimSpan1b.ToString("hh\:mm\:ss")
+        ' FormatTotal prints no sign, so the negative total shows as 00:03:30. It counts all the
+        ' hours, so a total of 25 hours shows as 25:00:00.
+        Label1.Text = FormatTotal(TimSpan1b)
     End Sub
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
         TimSpan2b = TimSpan2a.Add(TimeStamp2 - Now)
-        Label2.Text = TimSpan2b.ToString("hh\:mm\:ss")
+        Label2.Text = FormatTotal(TimSpan2b)
     End Sub
     Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         TimSpan3b = TimSpan3a.Add(TimeStamp3 - Now)
-        Label3.Text = TimSpan3b.ToString("hh\:mm\:ss")
+        Label3.Text = FormatTotal(TimSpan3b)
     End Sub
 
     Private Sub Timer4_Tick(sender As Object, e As EventArgs) Handles Timer4.Tick
         TimSpan4b = TimSpan4a.Add(TimeStamp4 - Now)
-        Label4.Text = TimSpan4b.ToString("hh\:mm\:ss")
+        Label4.Text = FormatTotal(TimSpan4b)
     End Sub
     Private Sub Timer5_Tick(sender As Object, e As EventArgs) Handles Timer5.Tick
         TimSpan5b = TimSpan5a.Add(TimeStamp5 - Now)
-        Label5.Text = TimSpan5b.ToString("hh\:mm\:ss")
+        Label5.Text = FormatTotal(TimSpan5b)
     End Sub
 
     Private Sub Timer6_Tick(sender As Object, e As EventArgs) Handles Timer6.Tick
         TimSpan6b = TimSpan6a.Add(TimeStamp6 - Now)
-        Label6.Text = TimSpan6b.ToString("hh\:mm\:ss")
+        Label6.Text = FormatTotal(TimSpan6b)
     End Sub
     Private Sub Timer7_Tick(sender As Object, e As EventArgs) Handles Timer7.Tick
         TimSpan7b = TimSpan7a.Add(TimeStamp7 - Now)
-        Label7.Text = TimSpan7b.ToString("hh\:mm\:ss")
+        Label7.Text = FormatTotal(TimSpan7b)
     End Sub
 
     Private Sub Timer8_Tick(sender As Object, e As EventArgs) Handles Timer8.Tick
         TimSpan8b = TimSpan8a.Add(TimeStamp8 - Now)
-        Label8.Text = TimSpan8b.ToString("hh\:mm\:ss")
+        Label8.Text = FormatTotal(TimSpan8b)
     End Sub
 
     ''' <summary>
@@ -816,14 +823,14 @@ Public Class Form1
         xlworksheet.Range("A" & lastUsedRow + 1).Value = Now
         ' The banked totals are negative, and the format writes them unsigned, as on screen. They
         ' are written as text, not as Excel times.
-        xlworksheet.Range("B" & lastUsedRow + 1).Value = TimSpan1a.ToString("hh\:mm\:ss")
-        xlworksheet.Range("C" & lastUsedRow + 1).Value = TimSpan2a.ToString("hh\:mm\:ss")
-        xlworksheet.Range("D" & lastUsedRow + 1).Value = TimSpan3a.ToString("hh\:mm\:ss")
-        xlworksheet.Range("E" & lastUsedRow + 1).Value = TimSpan4a.ToString("hh\:mm\:ss")
-        xlworksheet.Range("F" & lastUsedRow + 1).Value = TimSpan5a.ToString("hh\:mm\:ss")
-        xlworksheet.Range("G" & lastUsedRow + 1).Value = TimSpan6a.ToString("hh\:mm\:ss")
-        xlworksheet.Range("H" & lastUsedRow + 1).Value = TimSpan7a.ToString("hh\:mm\:ss")
-        xlworksheet.Range("I" & lastUsedRow + 1).Value = TimSpan8a.ToString("hh\:mm\:ss")
+        xlworksheet.Range("B" & lastUsedRow + 1).Value = FormatTotal(TimSpan1a)
+        xlworksheet.Range("C" & lastUsedRow + 1).Value = FormatTotal(TimSpan2a)
+        xlworksheet.Range("D" & lastUsedRow + 1).Value = FormatTotal(TimSpan3a)
+        xlworksheet.Range("E" & lastUsedRow + 1).Value = FormatTotal(TimSpan4a)
+        xlworksheet.Range("F" & lastUsedRow + 1).Value = FormatTotal(TimSpan5a)
+        xlworksheet.Range("G" & lastUsedRow + 1).Value = FormatTotal(TimSpan6a)
+        xlworksheet.Range("H" & lastUsedRow + 1).Value = FormatTotal(TimSpan7a)
+        xlworksheet.Range("I" & lastUsedRow + 1).Value = FormatTotal(TimSpan8a)
         ' Suppresses Excel's overwrite prompt so SaveAs can replace the existing file.
         xlApp.Application.DisplayAlerts = False
         xlworksheet.UsedRange.EntireColumn.AutoFit()
@@ -861,21 +868,21 @@ Public Class Form1
         ' count equals the designer default of 8, no event fires and the designer width stays.
         NumericUpDown1.Value = My.Settings.AnzahlUhren
         TimSpan1a = My.Settings.TimSpan1a
-        Label1.Text = TimSpan1a.ToString("hh\:mm\:ss")
+        Label1.Text = FormatTotal(TimSpan1a)
         TimSpan2a = My.Settings.TimSpan2a
-        Label2.Text = TimSpan2a.ToString("hh\:mm\:ss")
+        Label2.Text = FormatTotal(TimSpan2a)
         TimSpan3a = My.Settings.TimSpan3a
-        Label3.Text = TimSpan3a.ToString("hh\:mm\:ss")
+        Label3.Text = FormatTotal(TimSpan3a)
         TimSpan4a = My.Settings.TimSpan4a
-        Label4.Text = TimSpan4a.ToString("hh\:mm\:ss")
+        Label4.Text = FormatTotal(TimSpan4a)
         TimSpan5a = My.Settings.TimSpan5a
-        Label5.Text = TimSpan5a.ToString("hh\:mm\:ss")
+        Label5.Text = FormatTotal(TimSpan5a)
         TimSpan6a = My.Settings.TimSpan6a
-        Label6.Text = TimSpan6a.ToString("hh\:mm\:ss")
+        Label6.Text = FormatTotal(TimSpan6a)
         TimSpan7a = My.Settings.TimSpan7a
-        Label7.Text = TimSpan7a.ToString("hh\:mm\:ss")
+        Label7.Text = FormatTotal(TimSpan7a)
         TimSpan8a = My.Settings.TimSpan8a
-        Label8.Text = TimSpan8a.ToString("hh\:mm\:ss")
+        Label8.Text = FormatTotal(TimSpan8a)
     End Sub
 
     ''' <summary>
@@ -892,8 +899,15 @@ Public Class Form1
         My.Settings.TextBox8 = TextBox8.Text
         My.Settings.ZeileÜberschrift = m
         My.Settings.AnzahlUhren = NumericUpDown1.Value
-        ' A clock still running at close saves only its total up to its last pause. The current
-        ' run exists only in TimSpanNb.
+        ' A clock still running at close banks its current run first, so the saved total keeps it.
+        If Timer1.Enabled Then TimSpan1a = TimSpan1a.Add(TimeStamp1 - Now)
+        If Timer2.Enabled Then TimSpan2a = TimSpan2a.Add(TimeStamp2 - Now)
+        If Timer3.Enabled Then TimSpan3a = TimSpan3a.Add(TimeStamp3 - Now)
+        If Timer4.Enabled Then TimSpan4a = TimSpan4a.Add(TimeStamp4 - Now)
+        If Timer5.Enabled Then TimSpan5a = TimSpan5a.Add(TimeStamp5 - Now)
+        If Timer6.Enabled Then TimSpan6a = TimSpan6a.Add(TimeStamp6 - Now)
+        If Timer7.Enabled Then TimSpan7a = TimSpan7a.Add(TimeStamp7 - Now)
+        If Timer8.Enabled Then TimSpan8a = TimSpan8a.Add(TimeStamp8 - Now)
         My.Settings.TimSpan1a = TimSpan1a
         My.Settings.TimSpan2a = TimSpan2a
         My.Settings.TimSpan3a = TimSpan3a

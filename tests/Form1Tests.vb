@@ -55,7 +55,7 @@ Public Class Form1Tests
     Public Sub StartOpensForm1WithTheSavedState()
         ChangeStopwatch.My.Settings.TextBox8 = "Gespeichert"
         ChangeStopwatch.My.Settings.AnzahlUhren = 2
-        ChangeStopwatch.My.Settings.TimSpan8a = TimeSpan.FromSeconds(-75)
+        ChangeStopwatch.My.Settings.TimSpan8a = New TimeSpan(-1, -1, -1, -15)
         Dim shown As Form1 = Nothing
         Dim label = "", width = 0, visible = False
         Using closer As New Timer With {.Interval = 200}
@@ -72,7 +72,7 @@ Public Class Form1Tests
             Call New ChangeStopwatch.My.MyApplication().Run(New String() {})
         End Using
         Assert.True(visible)
-        Assert.Equal("Gespeichert 00:01:15", label)
+        Assert.Equal("Gespeichert 25:01:15", label)
         Assert.Equal(460, width)
         Assert.True(shown.IsDisposed)
     End Sub
@@ -186,6 +186,8 @@ Public Class Form1Tests
         Pump(1100)
         Form.Button5.PerformClick()
         Dim kept = Form.Label3.Text
+        Form.Button7.PerformClick()
+        Pump(1100)
         Form.Close()
         ChangeStopwatch.My.Settings.Save()
         ChangeStopwatch.My.Settings.Reload()
@@ -196,6 +198,7 @@ Public Class Form1Tests
             Assert.Equal(1060, restarted.Width)
             Assert.Equal(kept, restarted.Label3.Text)
             Assert.True(Seconds(restarted.Label3) >= 1)
+            Assert.True(Seconds(restarted.Label4) >= 1)
             Assert.Equal("Start", restarted.Button5.Text)
             Pump(200)
             Assert.Equal(kept, restarted.Label3.Text)
