@@ -43,7 +43,7 @@ Public Class Form1
     ''' Worksheet row of the last label header written. It is saved between sessions so the next
     ''' export can tell whether the labels changed.
     ''' </summary>
-    Dim m As Integer
+    Dim headerRow As Integer
 
     ''' <summary>
     ''' Writes a total as hh:mm:ss without its sign, as the custom format does, but with all its
@@ -768,9 +768,9 @@ Public Class Form1
         Dim xlApp As Excel.Application
         Dim xlWorkBook As Excel.Workbook
         Dim xlworksheet As Excel.Worksheet
-        Dim locc As String = "C:\"
+        Dim folder As String = "C:\"
         Dim file As String = "ChangeStopwatch"
-        Dim locd As String = locc & file & ".xlsx"
+        Dim filePath As String = folder & file & ".xlsx"
 
         xlApp = New Microsoft.Office.Interop.Excel.Application()
         xlApp.Visible = True
@@ -778,14 +778,14 @@ Public Class Form1
         Dim lastUsedRow As Integer
         Dim Leer As Boolean
         ' Dir returns an empty string when the file does not exist.
-        If Dir(locd) <> "" Then
-            xlWorkBook = xlApp.Workbooks.Open(locd)
+        If Dir(filePath) <> "" Then
+            xlWorkBook = xlApp.Workbooks.Open(filePath)
         Else
             xlWorkBook = xlApp.Workbooks.Add()
             Leer = True
             ' In a new workbook the first header goes directly under the title in A1, so the
             ' stored header row is restarted at 2.
-            m = 2
+            headerRow = 2
         End If
         ' The sheet is looked up by the name Tabelle1, both in an opened file and in a newly added
         ' workbook. A new workbook has that name only where Excel's default sheet name is
@@ -799,9 +799,9 @@ Public Class Form1
             xlworksheet.Range("A" & 1).Value = "ChangeStopwatch"
             xlworksheet.Range("A" & 1).Font.Bold = True
         End If
-        ' Only the most recent header row m is compared. A changed label in any of the eight
+        ' Only the most recent header row is compared. A changed label in any of the eight
         ' columns starts a new header row.
-        If xlworksheet.Range("B" & m).Value <> TextBox1.Text Or xlworksheet.Range("C" & m).Value <> TextBox2.Text Or xlworksheet.Range("D" & m).Value <> TextBox3.Text Or xlworksheet.Range("E" & m).Value <> TextBox4.Text Or xlworksheet.Range("F" & m).Value <> TextBox5.Text Or xlworksheet.Range("G" & m).Value <> TextBox6.Text Or xlworksheet.Range("H" & m).Value <> TextBox7.Text Or xlworksheet.Range("I" & m).Value <> TextBox8.Text Then
+        If xlworksheet.Range("B" & headerRow).Value <> TextBox1.Text Or xlworksheet.Range("C" & headerRow).Value <> TextBox2.Text Or xlworksheet.Range("D" & headerRow).Value <> TextBox3.Text Or xlworksheet.Range("E" & headerRow).Value <> TextBox4.Text Or xlworksheet.Range("F" & headerRow).Value <> TextBox5.Text Or xlworksheet.Range("G" & headerRow).Value <> TextBox6.Text Or xlworksheet.Range("H" & headerRow).Value <> TextBox7.Text Or xlworksheet.Range("I" & headerRow).Value <> TextBox8.Text Then
             xlworksheet.Range("B" & lastUsedRow).Value = TextBox1.Text
             xlworksheet.Range("C" & lastUsedRow).Value = TextBox2.Text
             xlworksheet.Range("D" & lastUsedRow).Value = TextBox3.Text
@@ -813,8 +813,8 @@ Public Class Form1
             xlworksheet.Range("B" & lastUsedRow & ":" & "I" & lastUsedRow).HorizontalAlignment = Excel.XlHAlign.xlHAlignCenter
             xlworksheet.Range("B" & lastUsedRow & ":" & "I" & lastUsedRow).Font.Bold = True
             ' The new header sits at lastUsedRow, so the data row lands right below it. Example:
-            ' header in row 6, data in row 7, and m becomes 6.
-            m = lastUsedRow
+            ' header in row 6, data in row 7, and headerRow becomes 6.
+            headerRow = lastUsedRow
         Else
             ' Labels are unchanged, so the data goes into lastUsedRow itself after the +1 below.
             lastUsedRow = lastUsedRow - 1
@@ -834,12 +834,12 @@ Public Class Form1
         ' Suppresses Excel's overwrite prompt so SaveAs can replace the existing file.
         xlApp.Application.DisplayAlerts = False
         xlworksheet.UsedRange.EntireColumn.AutoFit()
-        xlWorkBook.SaveAs(locc & file & ".xlsx")
+        xlWorkBook.SaveAs(folder & file & ".xlsx")
         ' The success message is shown only when the file was newly created. Later exports save
         ' without any message.
-        If Dir(locc & file & ".xlsx") <> "" Then
+        If Dir(folder & file & ".xlsx") <> "" Then
             If Leer = True Then
-                MsgBox("gespeichert hier:" & vbNewLine & locc & file & ".xlsx", vbSystemModal, "Information")
+                MsgBox("gespeichert hier:" & vbNewLine & folder & file & ".xlsx", vbSystemModal, "Information")
             End If
         Else
             MsgBox("Speicherung 1 ist fehlgeschlagen!", 64 + vbSystemModal, "Information")
@@ -863,7 +863,7 @@ Public Class Form1
         TextBox6.Text = My.Settings.TextBox6
         TextBox7.Text = My.Settings.TextBox7
         TextBox8.Text = My.Settings.TextBox8
-        m = My.Settings.ZeileÜberschrift
+        headerRow = My.Settings.ZeileÜberschrift
         ' Setting the value resizes the form through NumericUpDown1_ValueChanged. If the saved
         ' count equals the designer default of 8, no event fires and the designer width stays.
         NumericUpDown1.Value = My.Settings.AnzahlUhren
@@ -897,7 +897,7 @@ Public Class Form1
         My.Settings.TextBox6 = TextBox6.Text
         My.Settings.TextBox7 = TextBox7.Text
         My.Settings.TextBox8 = TextBox8.Text
-        My.Settings.ZeileÜberschrift = m
+        My.Settings.ZeileÜberschrift = headerRow
         My.Settings.AnzahlUhren = NumericUpDown1.Value
         ' A clock still running at close banks its current run first, so the saved total keeps it.
         If Timer1.Enabled Then TimSpan1a = TimSpan1a.Add(TimeStamp1 - Now)
