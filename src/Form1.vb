@@ -6,7 +6,6 @@ Imports Microsoft.Office.Interop
 ''' to Excel.
 ''' </summary>
 Public Class Form1
-    Dim spareForm As Windows.Forms.Form = New Form
     ''' <summary>
     ''' When clock N was last started or resumed. The elapsed time of the current run is measured
     ''' from this value.
@@ -842,7 +841,7 @@ Public Class Form1
                 MsgBox("gespeichert hier:" & vbNewLine & folder & file & ".xlsx", vbSystemModal, "Information")
             End If
         Else
-            MsgBox("Speicherung 1 ist fehlgeschlagen!", 64 + vbSystemModal, "Information")
+            MsgBox("Speicherung 1 ist fehlgeschlagen!", vbInformation + vbSystemModal, "Information")
         End If
         ' The workbook must be closed before Quit, and alerts are restored first so the Excel
         ' instance is left with its normal settings.
